@@ -9,13 +9,12 @@ Namespace My
         Private Sub MyApplication_Startup(ByVal sender As Object, ByVal e As Microsoft.VisualBasic.ApplicationServices.StartupEventArgs) Handles Me.Startup
 
 
-            Dim strathtro As String = IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly.GetName.CodeBase)
-            ' GetDirectoryName turns the CodeBase URI into a path like "file:\C:\App", so dropping
-            ' the first six characters leaves "C:\App".
-            strathtro = strathtro.Substring(6)
+            ' CodeBase is a URI ("file:///C:/App/x.exe", "file:///app/x.exe" on Mono); its local path
+            ' gives the folder of the executable on either.
+            Dim strathtro As String = IO.Path.GetDirectoryName(New Uri(System.Reflection.Assembly.GetExecutingAssembly.GetName.CodeBase).LocalPath)
             ' The folders sit next to the executable and are created before the main form opens.
-            If IO.Directory.Exists(strathtro & "\Layout Images") = False Then IO.Directory.CreateDirectory(strathtro & "\Layout Images")
-            If IO.Directory.Exists(strathtro & "\Rodali Layouts") = False Then IO.Directory.CreateDirectory(strathtro & "\Rodali Layouts")
+            If IO.Directory.Exists(IO.Path.Combine(strathtro, "Layout Images")) = False Then IO.Directory.CreateDirectory(IO.Path.Combine(strathtro, "Layout Images"))
+            If IO.Directory.Exists(IO.Path.Combine(strathtro, "Rodali Layouts")) = False Then IO.Directory.CreateDirectory(IO.Path.Combine(strathtro, "Rodali Layouts"))
 
         End Sub
 
