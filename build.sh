@@ -2,7 +2,7 @@
 # Installs what the programs and their tests need, builds the programs into bin/ and runs the tests.
 set -e
 cd "$(dirname "$0")"
-packages="mono-runtime mono-devel libmono-system-windows-forms4.0-cil xvfb xauth libsqlcipher0 gcc"
+packages="mono-runtime mono-devel libmono-system-windows-forms4.0-cil xvfb xauth xdotool libsqlcipher0 gcc"
 if ! dpkg -s $packages > /dev/null 2>&1; then
     sudo=$([ "$(id -u)" = 0 ] || echo sudo)
     $sudo apt-get update
@@ -12,7 +12,7 @@ dotnet build tests/Tests.vbproj
 nuget=$(dotnet nuget locals global-packages --list | sed 's/^global-packages: //')
 results=tests/bin/Debug/net48/results.xml
 xvfb-run -a mono "$nuget/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" \
-    tests/bin/Debug/net48/Tests.dll -noshadow -xml "$results" || true
+    tests/bin/Debug/net48/Tests.dll -noshadow -noappdomain -xml "$results" || true
 summary=$(grep -m1 '<assembly ' "$results")
 count() { echo "$summary" | grep -o " $1=\"[0-9]*\"" | grep -o '[0-9]*'; }
 passed=$(count passed); failed=$(( $(count failed) + $(count errors) ))

@@ -12,3 +12,8 @@ int IsWindowVisible(int hwnd) { return hwnd != 0; }
 int GetParent(int hwnd) { return 0; }
 int GetWindow(int hwnd, int cmd) { return 0; }
 int GetWindowLongA(int hwnd, int index) { return 0; }
+
+/* A window has no process or thread here, and no caret to report. */
+int GetWindowThreadProcessId(intptr_t hwnd, int *pid) { if (pid) *pid = 0; return 0; }
+int GetGUIThreadInfo(int thread, void *info) { return 0; }
+int ClientToScreen(intptr_t hwnd, void *point) { return 1; }

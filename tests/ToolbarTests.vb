@@ -1,0 +1,134 @@
+Imports System.IO
+Imports System.Windows.Forms
+Imports Rodali
+Imports Xunit
+
+' The toolbar's buttons and menus, on the toolbar main shows at start.
+Public Class ToolbarTests
+    Implements IDisposable
+
+    ReadOnly settings As Rodali.My.MySettings = Rodali.My.MySettings.Default
+    ReadOnly m As main = Rodali.My.MyProject.Forms.main
+    ReadOnly dir As String = WorkIn("Rodali Layouts")
+
+    Sub New()
+        m.Show()
+    End Sub
+
+    Sub Dispose() Implements IDisposable.Dispose
+        m.shortcutkey.Dispose()
+        For Each f In Application.OpenForms.Cast(Of Form).ToList()
+            f.Dispose()
+        Next
+    End Sub
+
+    Shared Function Opened(Of T As Form)() As T
+        Return Application.OpenForms.OfType(Of T).SingleOrDefault()
+    End Function
+
+    Shared Sub Click(c As Control)
+        CallPrivate(c, "OnClick", EventArgs.Empty)
+    End Sub
+
+    Shared Sub Xdotool(args As String)
+        Process.Start("xdotool", args).WaitForExit()
+        RodaliTests.Pump()
+    End Sub
+
+    <Fact>
+    Sub The_key_button_opens_the_chart_of_the_chosen_layout()
+        settings.phonetic_live = True
+        Click(m.PictureBox8)
+        Assert.NotNull(Opened(Of phnLayoutForm)())
+        settings.phonetic_live = False
+        settings.inscript_live = True
+        Click(m.PictureBox8)
+        Assert.NotNull(Opened(Of inscLayoutForm)())
+        RodaliTests.SaveLayout("mine", "k=ক")
+        settings.inscript_live = False
+        settings.custom_live = True
+        settings.live_window = False
+        settings.customlayout = "mine"
+        m.switchWritingMode()
+        Click(m.PictureBox8)
+        Dim grid = Opened(Of customLayout)().DataGridView1
+        Assert.Equal("ক", grid.Rows(0).Cells("Assamese_char").Value)
+        Assert.True(grid.ReadOnly)
+        m.switchWritingMode()
+    End Sub
+
+    <Fact>
+    Sub Credits_and_About_open_and_About_tells_the_version()
+        Click(m.PictureBox6)
+        Assert.NotNull(Opened(Of credits)())
+        m.AboutToolStripMenuItem.PerformClick()
+        Dim about = Opened(Of AboutBox)()
+        ' My.Application.Info describes the program that runs: the test runner here, Rodali 3.0 in bin/.
+        Dim running = Reflection.Assembly.GetEntryAssembly().GetName()
+        Assert.Equal("Version " & running.Version.ToString(2), about.LabelVersion.Text)
+        Assert.Equal("3.0", GetType(main).Assembly.GetName().Version.ToString(2))
+        about.OKButton.PerformClick()
+        Assert.Null(Opened(Of AboutBox)())
+    End Sub
+
+    <Fact>
+    Sub The_editor_and_the_mouse_keyboard_start_by_name_from_the_working_folder()
+        For Each name In {"RodKBCustomizer", "MouseClick"}
+            File.WriteAllText(Path.Combine(dir, name), "#!/bin/sh" & vbLf & "touch started-" & name & vbLf)
+            Process.Start("chmod", "+x " & name).WaitForExit()
+        Next
+        m.CustomizeKeyboardToolStripMenuItem.PerformClick()
+        Click(m.PictureBox7)
+        Threading.Thread.Sleep(500)
+        Assert.True(File.Exists(Path.Combine(dir, "started-RodKBCustomizer")))
+        Assert.True(File.Exists(Path.Combine(dir, "started-MouseClick")))
+    End Sub
+
+    <Fact>
+    Sub The_update_checks_say_they_could_not_connect()
+        Const offline = "Couldnot Connect to the Server. Check Your Internet Connection"
+        Assert.Equal(offline, MessageOf(Sub() m.CheckForDictionaryUpdateToolStripMenuItem.PerformClick()))
+        Assert.Equal(offline, MessageOf(Sub() m.CheckForProgramToolStripMenuItem.PerformClick()))
+    End Sub
+
+    <Fact>
+    Sub The_toolbar_follows_the_pointer_when_dragged()
+        RodaliTests.Pump()
+        Dim x = m.Left + 30, y = m.Top + 15
+        Xdotool("mousemove " & x & " " & y & " mousedown 1")
+        Xdotool("mousemove " & (x + 50) & " " & (y + 50))
+        Dim start = m.Location
+        Xdotool("mousemove " & (x + 150) & " " & (y + 150))
+        Xdotool("mouseup 1")
+        Assert.Equal(New Drawing.Point(start.X + 100, start.Y + 100), m.Location)
+    End Sub
+
+    Shared Function Lines(program As String, args As String) As String()
+        Dim p = Process.Start(New ProcessStartInfo(program, args) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Return p.StandardOutput.ReadToEnd().Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
+    End Function
+
+    <Fact>
+    Sub The_close_button_ends_Rodali()
+        ' Rodali's own process, told from this one's toolbar by its new window.
+        Dim before = Lines("xdotool", "search --name ""Rodali 3.0""")
+        Dim exe = GetType(main).Assembly.Location
+        Dim p = Process.Start(New ProcessStartInfo("mono", """" & exe & """") With {.UseShellExecute = False})
+        Try
+            Dim window As String = Nothing
+            For i = 1 To 100
+                window = Lines("xdotool", "search --name ""Rodali 3.0""").Except(before).FirstOrDefault()
+                If window IsNot Nothing Then Exit For
+                Threading.Thread.Sleep(100)
+            Next
+            Assert.NotNull(window)
+            Threading.Thread.Sleep(1000)
+            Assert.False(p.HasExited)
+            Dim geometry = Lines("xdotool", "getwindowgeometry --shell " & window).Select(Function(l) l.Split("="c)).ToDictionary(Function(kv) kv(0), Function(kv) kv(1))
+            Process.Start("xdotool", "mousemove " & (CInt(geometry("X")) + 422) & " " & (CInt(geometry("Y")) + 24) & " click 1").WaitForExit()
+            Assert.True(p.WaitForExit(10000))
+        Finally
+            If Not p.HasExited Then p.Kill()
+        End Try
+    End Sub
+End Class
