@@ -11,6 +11,7 @@ fi
 dotnet build tests/Tests.vbproj
 nuget=$(dotnet nuget locals global-packages --list | sed 's/^global-packages: //')
 results=tests/bin/Debug/net48/results.xml
+rm -f "$results"
 xvfb-run -a mono "$nuget/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" \
     tests/bin/Debug/net48/Tests.dll -noshadow -noappdomain -xml "$results" || true
 summary=$(grep -m1 '<assembly ' "$results")

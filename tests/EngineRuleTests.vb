@@ -41,15 +41,18 @@ Public Class EngineRuleTests
         Dim live = Rodali.My.MyProject.Forms.live_text
         live.Show()
         live.gen_pat = False
-        ' "-" types "-" in the phonetic layout, which SendKeys can send here.
+        ' Under Xvfb SendKeys has no active window to type into, so the output goes nowhere.
         Assert.True(Press(engine, Keys.OemMinus))
         Assert.Equal("-", phonetic_char.word)
         Assert.Equal("-", live.Label1.Text)
         Assert.True(live.gen_pat)
+        Assert.True(Press(engine, Keys.K))
+        Assert.True(Press(engine, Keys.D1))
+        Assert.Equal("-k1", phonetic_char.word)
         phonetic_char.di_live = False
         Assert.True(Press(engine, Keys.Back))
-        Assert.Equal("", phonetic_char.word)
-        Assert.Equal("", live.Label1.Text)
+        Assert.Equal("-k", phonetic_char.word)
+        Assert.Equal("-k", live.Label1.Text)
     End Sub
 
     <Fact>
@@ -105,8 +108,16 @@ Public Class EngineRuleTests
     End Sub
 
     <Fact>
-    Sub The_phonetic_engine_starts_with_the_autocorrect_list_and_keeps_an_edited_one()
+    Sub The_phonetic_engine_corrects_a_listed_word_at_its_end_and_keeps_an_edited_list()
         Assert.Contains("bank=বেংক", auto_undo.ac)
+        ' The typed output is erased for the correction before the break key passes.
+        phonetic_char.word = "bank"
+        Assert.False(Press(engine, Keys.Space))
+        Assert.True(phonetic_char.di_live)
+        phonetic_char.di_live = False
+        phonetic_char.word = "banks"
+        Assert.False(Press(engine, Keys.Space))
+        Assert.False(phonetic_char.di_live)
         ' The list beside the program is read, not rewritten, at the next start.
         Dim beside = Path.Combine(Path.GetDirectoryName(Reflection.Assembly.GetEntryAssembly().Location), "atc.rdl")
         Environment.CurrentDirectory = Path.GetDirectoryName(beside)
