@@ -24,6 +24,7 @@ Public Class EngineRuleTests
         If phonetic_char.live_open() Then Rodali.My.MyProject.Forms.m_live_text.Dispose()
     End Sub
 
+    ''' <summary>Sends a key down to the engine's hook as the message loop would; True if swallowed.</summary>
     Shared Function Press(e As phonetic_char, key As Keys) As Boolean
         Return e.m_Hook.PreFilterMessage(Message.Create(IntPtr.Zero, &H100, New IntPtr(key), IntPtr.Zero))
     End Function

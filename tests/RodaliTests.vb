@@ -44,11 +44,6 @@ Public Class RodaliTests
         Next
     End Sub
 
-    ''' <summary>Sends a key down to the engine's hook as the message loop would; True if swallowed.</summary>
-    Shared Function Press(e As phonetic_char, key As Keys) As Boolean
-        Return e.m_Hook.PreFilterMessage(Message.Create(IntPtr.Zero, &H100, New IntPtr(key), IntPtr.Zero))
-    End Function
-
     <Theory>
     <InlineData("phonetic", "ph", True, True)>
     <InlineData("inscript", "insc", False, True)>
