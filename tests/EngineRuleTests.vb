@@ -57,7 +57,7 @@ Public Class EngineRuleTests
     End Sub
 
     <Fact>
-    Sub Back_passes_when_Rodali_sent_it_or_no_word_is_typed()
+    Sub Back_passes_when_the_live_window_sent_it_or_no_word_is_typed()
         phonetic_char.word = "k"
         phonetic_char.di_live = True
         Assert.False(Press(engine, Keys.Back))
@@ -68,12 +68,11 @@ Public Class EngineRuleTests
     End Sub
 
     <Fact>
-    Sub Keys_pass_unconverted_while_unblocked_and_when_injected_or_typing_nothing()
+    Sub Keys_pass_unconverted_while_unblocked_and_when_typing_nothing()
         phonetic_char.unblock = True
         Assert.False(Press(engine, Keys.K))
         Assert.False(Press(engine, Keys.F11))
         phonetic_char.unblock = False
-        Assert.False(Press(engine, Keys.Packet))
         Assert.False(Press(engine, Keys.Left))
         Assert.False(Press(engine, Keys.F5))
         Assert.Equal("", phonetic_char.word)
@@ -111,14 +110,12 @@ Public Class EngineRuleTests
     <Fact>
     Sub The_phonetic_engine_corrects_a_listed_word_at_its_end_and_keeps_an_edited_list()
         Assert.Contains("bank=বেংক", auto_undo.ac)
-        ' The typed output is erased for the correction before the break key passes.
+        ' A whole listed word is corrected; the break key passes after it.
+        Assert.Equal("বেংক", CallPrivate(engine, "corrected", "bank"))
+        Assert.Null(CallPrivate(engine, "corrected", "banks"))
         phonetic_char.word = "bank"
         Assert.False(Press(engine, Keys.Space))
-        Assert.True(phonetic_char.di_live)
-        phonetic_char.di_live = False
-        phonetic_char.word = "banks"
-        Assert.False(Press(engine, Keys.Space))
-        Assert.False(phonetic_char.di_live)
+        Assert.Equal("", phonetic_char.word)
         ' The list beside the program is read, not rewritten, at the next start.
         Dim beside = Path.Combine(Path.GetDirectoryName(Reflection.Assembly.GetEntryAssembly().Location), "atc.rdl")
         Environment.CurrentDirectory = Path.GetDirectoryName(beside)

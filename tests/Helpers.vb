@@ -7,19 +7,18 @@ Imports Xunit
 
 Module Helpers
     ''' <summary>
-    ''' Runs action and answers the first message box it shows; returns that box's text, or "" if it
-    ''' showed none. Reads the text of Mono's message box form.
+    ''' Runs action and gives every message box it shows the answer; returns their texts, one a
+    ''' line, or "" if it showed none. Reads the text of Mono's message box form.
     ''' </summary>
-    Function MessageOf(action As Action) As String
-        Dim text As String = ""
+    Function MessageOf(action As Action, Optional answer As DialogResult = DialogResult.OK) As String
+        Dim texts As New List(Of String)
         Dim t As New Timer With {.Interval = 50}
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms
                                    Dim field = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
                                    If field IsNot Nothing Then
-                                       text = CStr(field.GetValue(f))
-                                       t.Stop()
-                                       f.Close()
+                                       texts.Add(CStr(field.GetValue(f)))
+                                       f.DialogResult = answer
                                        Exit For
                                    End If
                                Next
@@ -30,7 +29,7 @@ Module Helpers
         Finally
             t.Dispose()
         End Try
-        Return text
+        Return String.Join(vbLf, texts)
     End Function
 
     ''' <summary>Calls a method that a program keeps to itself (an event handler, On... raisers).</summary>

@@ -99,6 +99,33 @@ Public Class RodaliTests
     End Sub
 
     <Fact>
+    Sub The_engine_s_own_output_passes_its_hook_and_leaves_the_word()
+        WorkIn("Rodali Layouts")
+        SaveLayout("mine", "a=x", "b=y")
+        Choose("custom", True, False, "mine")
+        Dim m = Rodali.My.MyProject.Forms.main
+        Try
+            m.Show()
+            Pump()
+            ' The toolbar made the active window, so that SendKeys output arrives through the hooks.
+            Process.Start("xdotool", "windowfocus " & m.Handle.ToInt64() & " key ctrl+space").WaitForExit()
+            Pump()
+            For Each key In {"a", "b"}
+                Process.Start("xdotool", "key " & key).WaitForExit()
+                Pump()
+            Next
+            Assert.Equal("ab", phonetic_char.word)
+            Assert.Equal("ab", Rodali.My.MyProject.Forms.m_live_text.Label1.Text)
+        Finally
+            If m.EN_DI Then m.switchWritingMode()
+            m.shortcutkey.Dispose()
+            m.Dispose()
+            ' The X focus back on PointerRoot (1), as Xvfb starts, so that no Rodali window is active.
+            Process.Start("xdotool", "windowfocus 1").WaitForExit()
+        End Try
+    End Sub
+
+    <Fact>
     Sub The_three_layouts_convert_keys_a_custom_one_as_the_editor_saved_it()
         Assert.Equal("কখি", phonetic_word.eng2assam("kakhi"))
         Assert.Equal("কখি", insc_word.eng2assam("kKf"))

@@ -44,17 +44,15 @@ Public Class ToolbarTests
         settings.inscript_live = True
         Click(m.PictureBox8)
         Assert.NotNull(Opened(Of inscLayoutForm)())
-        RodaliTests.SaveLayout("mine", "k=ক")
+        ' The layout Keyboard Settings chose, before any switch.
+        RodaliTests.SaveLayout("mine", "a=x", "b=y")
         settings.inscript_live = False
         settings.custom_live = True
-        settings.live_window = False
         settings.customlayout = "mine"
-        m.switchWritingMode()
         Click(m.PictureBox8)
         Dim grid = Opened(Of customLayout)().DataGridView1
-        Assert.Equal("ক", grid.Rows(0).Cells("Assamese_char").Value)
+        Assert.Equal({"a", "x", "b", "y"}, grid.Rows.Cast(Of DataGridViewRow).SelectMany(Function(r) {r.Cells("Roman_char").Value, r.Cells("Assamese_char").Value}))
         Assert.True(grid.ReadOnly)
-        m.switchWritingMode()
     End Sub
 
     <Fact>
@@ -84,23 +82,62 @@ Public Class ToolbarTests
         Assert.True(File.Exists(Path.Combine(dir, "started-MouseClick")))
     End Sub
 
-    <Fact>
-    Sub The_update_checks_say_they_could_not_connect()
-        Const offline = "Couldnot Connect to the Server. Check Your Internet Connection"
-        Assert.Equal(offline, MessageOf(Sub() m.CheckForDictionaryUpdateToolStripMenuItem.PerformClick()))
-        Assert.Equal(offline, MessageOf(Sub() m.CheckForProgramToolStripMenuItem.PerformClick()))
+    Shared Function FreePort() As Integer
+        Dim l As New Net.Sockets.TcpListener(Net.IPAddress.Any, 0)
+        l.Start()
+        FreePort = CType(l.LocalEndpoint, Net.IPEndPoint).Port
+        l.Stop()
+    End Function
+
+    <Theory>
+    <InlineData("dictionary/dbversion.txt", "Your Dictionary is currently up-to-date.Please check later.", "A new version of the Dictionary is available. Do you want to update it now?")>
+    <InlineData("program/proversion.txt", "This version of Rodali is currently up-to-date.Please check later.", "A new version of Rodali is available. Do you want to download it now?")>
+    Sub An_update_check_compares_the_stand_in_server_s_version_with_300(file As String, upToDate As String, question As String)
+        Dim check = If(file.StartsWith("dictionary"), m.CheckForDictionaryUpdateToolStripMenuItem, m.CheckForProgramToolStripMenuItem)
+        ' The stand-in's files, as the build copies them, served as the README says.
+        Dim served = Path.Combine(dir, "updates")
+        Dim copied = Path.Combine(Path.GetDirectoryName(GetType(ToolbarTests).Assembly.Location), "updates")
+        For Each f In Directory.GetFiles(copied, "*.txt", SearchOption.AllDirectories)
+            Dim target = Path.Combine(served, f.Substring(copied.Length + 1))
+            Directory.CreateDirectory(Path.GetDirectoryName(target))
+            IO.File.Copy(f, target)
+        Next
+        Dim port = FreePort()
+        settings("update_server") = "http://localhost:" & port & "/"
+        Dim server = Process.Start(New ProcessStartInfo("python3", "-m http.server " & port & " --directory """ & served & """") With {.UseShellExecute = False, .RedirectStandardError = True})
+        Try
+            For i = 1 To 100
+                Try
+                    Using c As New Net.Sockets.TcpClient("localhost", port)
+                    End Using
+                    Exit For
+                Catch ex As Net.Sockets.SocketException
+                    Threading.Thread.Sleep(100)
+                End Try
+            Next
+            Assert.Equal(upToDate, MessageOf(Sub() check.PerformClick()))
+            IO.File.WriteAllText(Path.Combine(served, file), "301")
+            ' Answered No, the question is all that happens.
+            Assert.Equal(question, MessageOf(Sub() check.PerformClick(), DialogResult.No))
+            server.Kill()
+            server.WaitForExit()
+            Assert.Equal("Couldnot Connect to the Server. Check Your Internet Connection", MessageOf(Sub() check.PerformClick()))
+        Finally
+            If Not server.HasExited Then server.Kill()
+        End Try
     End Sub
 
     <Fact>
-    Sub The_toolbar_follows_the_pointer_when_dragged()
+    Sub The_grabbed_point_of_the_grip_stays_under_the_pointer_when_dragged()
         RodaliTests.Pump()
+        Dim start = m.Location
         Dim x = m.Left + 30, y = m.Top + 15
         Xdotool("mousemove " & x & " " & y & " mousedown 1")
         Xdotool("mousemove " & (x + 50) & " " & (y + 50))
-        Dim start = m.Location
+        Assert.Equal(New Drawing.Point(start.X + 50, start.Y + 50), m.Location)
         Xdotool("mousemove " & (x + 150) & " " & (y + 150))
         Xdotool("mouseup 1")
-        Assert.Equal(New Drawing.Point(start.X + 100, start.Y + 100), m.Location)
+        Assert.Equal(New Drawing.Point(start.X + 150, start.Y + 150), m.Location)
     End Sub
 
     Shared Function Lines(program As String, args As String) As String()

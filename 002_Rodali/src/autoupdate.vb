@@ -10,7 +10,7 @@ Public Class autoupdate
         Dim url As String
         Try
             Dim client As New WebClient()
-            url = "https://updates.example/dictionary/dbversion.txt"
+            url = My.Settings.update_server & "dictionary/dbversion.txt"
             ver = Int32.Parse(client.DownloadString(url))
 
             If ver <= 300 Then
@@ -39,7 +39,7 @@ Public Class autoupdate
         Dim url As String
         Try
             Dim client As New WebClient()
-            url = "https://updates.example/program/proversion.txt"
+            url = My.Settings.update_server & "program/proversion.txt"
             ver = Int32.Parse(client.DownloadString(url))
             If ver <= 300 Then
                 MsgBox("This version of Rodali is currently up-to-date.Please check later.")
@@ -47,7 +47,7 @@ Public Class autoupdate
                 Dim o As MsgBoxResult = MsgBox("A new version of Rodali is available. Do you want to download it now?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Confirm")
 
                 If o = vbYes Then
-                    Process.Start("https://updates.example/program/")
+                    Process.Start(My.Settings.update_server & "program/")
                 End If
             End If
         Catch ex As Exception

@@ -133,7 +133,7 @@ Public Class main
     End Sub
 
     Private Sub PictureBox9_MouseDown(sender As Object, e As MouseEventArgs) Handles PictureBox9.MouseDown
-        mouse_offset = New Point(-e.X, -e.Y)
+        mouse_offset = New Point(-e.X - PictureBox9.Left, -e.Y - PictureBox9.Top)
 
     End Sub
 

@@ -8,9 +8,11 @@ Imports System.Text.RegularExpressions
 Public Class phonetic_char
     Public WithEvents m_Hook As New ax.KeyboardLowLevelHook
     ''' <summary>
-    ''' Set True before each Back that Rodali itself sends; the next Back seen passes and clears it.
+    ''' Set True before each Back that the live window sends; the next Back seen passes and clears it.
     ''' </summary>
     Public Shared di_live As Boolean = False
+    ''' <summary>True while the engine sends its own output; the keys seen meanwhile pass untouched.</summary>
+    Shared sending As Boolean = False
     ''' <summary>Toggled by F11; the live window reads it to choose its second dictionary table.</summary>
     Public Shared pressedF11 As Boolean = False
     ''' <summary>While True every key passes unconverted.</summary>
@@ -54,8 +56,7 @@ Public Class phonetic_char
     End Function
 
     Private Sub m_Hook_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles m_Hook.KeyDown
-        ' Keys that SendKeys injects as characters are Rodali's own output.
-        If unblock Or e.KeyCode = Keys.Packet Then Return
+        If unblock Or sending Then Return
         Select Case e.KeyCode
             Case Keys.F11
                 pressedF11 = Not pressedF11
@@ -89,13 +90,20 @@ Public Class phonetic_char
         send_text(old, convert(word))
     End Sub
 
-    ''' <summary>Erases n characters before the caret, then types text.</summary>
+    ''' <summary>
+    ''' Erases n characters before the caret, then types text. SendWait returns once the keys have
+    ''' come through the hooks, so they are seen while sending is set.
+    ''' </summary>
     Shared Sub send_text(ByVal n As Integer, ByVal text As String)
-        For cn As Integer = 1 To n
-            di_live = True
-            SendKeys.Send("{BS}")
-        Next
-        If text <> "" Then SendKeys.Send(Regex.Replace(text, "[+^%~(){}\[\]]", "{$0}"))
+        sending = True
+        Try
+            For cn As Integer = 1 To n
+                SendKeys.SendWait("{BS}")
+            Next
+            If text <> "" Then SendKeys.SendWait(Regex.Replace(text, "[+^%~(){}\[\]]", "{$0}"))
+        Finally
+            sending = False
+        End Try
     End Sub
 
     Shared Sub new_word()

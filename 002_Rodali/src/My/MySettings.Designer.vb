@@ -110,6 +110,15 @@ Namespace My
                 Me("customlayout") = value
             End Set
         End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://updates.example/")>  _
+        Public ReadOnly Property update_server() As String
+            Get
+                Return CType(Me("update_server"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 
