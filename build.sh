@@ -2,7 +2,7 @@
 # Installs what the programs and their tests need, builds the programs into bin/ and runs the tests.
 set -e
 cd "$(dirname "$0")"
-packages="mono-runtime mono-devel libmono-system-windows-forms4.0-cil xvfb xauth xdotool libsqlcipher0 gcc"
+packages="mono-runtime mono-devel libmono-system-windows-forms4.0-cil xvfb xauth xdotool libsqlcipher0 gcc libx11-dev libxres-dev"
 if ! dpkg -s $packages > /dev/null 2>&1; then
     sudo=$([ "$(id -u)" = 0 ] || echo sudo)
     $sudo apt-get update

@@ -115,12 +115,20 @@ Public Class RodaliTests
                 Pump()
             Next
             Assert.Equal("ab", phonetic_char.word)
-            Assert.Equal("ab", Rodali.My.MyProject.Forms.m_live_text.Label1.Text)
+            ' Once Timer1 has ticked, the live window shows while a Rodali window has the X focus,
+            ' and hides when the focus is back on PointerRoot (1), as Xvfb starts.
+            Pump() : Pump()
+            Dim live = Rodali.My.MyProject.Forms.m_live_text
+            Assert.True(live.Visible)
+            Assert.Equal("ab", live.Label1.Text)
+            Process.Start("xdotool", "windowfocus 1").WaitForExit()
+            Pump() : Pump()
+            Assert.False(live.Visible)
         Finally
             If m.EN_DI Then m.switchWritingMode()
             m.shortcutkey.Dispose()
             m.Dispose()
-            ' The X focus back on PointerRoot (1), as Xvfb starts, so that no Rodali window is active.
+            ' The X focus back on PointerRoot, so that no Rodali window is active.
             Process.Start("xdotool", "windowfocus 1").WaitForExit()
         End Try
     End Sub
