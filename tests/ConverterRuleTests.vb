@@ -13,6 +13,11 @@ Public Class ConverterRuleTests
         Assert.Equal("নৃ", phonetic_word.eng2assam("nrri"))
         Assert.Equal(ChrW(&H200C) & "।", phonetic_word.eng2assam("."))
         Assert.Equal("", phonetic_word.eng2assam(""))
+        ' An aspirate keeps its aspiration under r-phala, and b after "ng" stays a letter of its own.
+        Assert.Equal("ঢ্ৰ", phonetic_word.eng2assam("Dhr"))
+        Assert.Equal("ংব", phonetic_word.eng2assam("ngb"))
+        ' predict reads each r as R, key by key.
+        Assert.Equal("কড়", phonetic_word.predict("kar"))
     End Sub
 
     <Fact>

@@ -55,11 +55,10 @@ Public Class auto_undo
         End If
     End Function
     Public Shared Sub is_empty_file()
-        Dim PathToApp As String = IO.Path.GetDirectoryName(Reflection.Assembly.GetEntryAssembly.Location)
         Dim size As Long
-        If File.Exists(IO.Path.Combine(PathToApp, "atc.rdl")) Then
+        If File.Exists("atc.rdl") Then
 
-            Dim fi As New FileInfo(IO.Path.Combine(PathToApp, "atc.rdl"))
+            Dim fi As New FileInfo("atc.rdl")
             size = fi.Length
             If size < 10 Or size / 1024 > 50 Then
 

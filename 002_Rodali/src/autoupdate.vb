@@ -12,6 +12,7 @@ Public Class autoupdate
             Dim client As New WebClient()
             url = My.Settings.update_server & "dictionary/dbversion.txt"
             ver = Int32.Parse(client.DownloadString(url))
+            client.Dispose()
 
             If ver <= 300 Then
                 MsgBox("Your Dictionary is currently up-to-date.Please check later.")
@@ -41,6 +42,7 @@ Public Class autoupdate
             Dim client As New WebClient()
             url = My.Settings.update_server & "program/proversion.txt"
             ver = Int32.Parse(client.DownloadString(url))
+            client.Dispose()
             If ver <= 300 Then
                 MsgBox("This version of Rodali is currently up-to-date.Please check later.")
             Else

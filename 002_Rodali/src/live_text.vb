@@ -27,6 +27,7 @@ Public Class live_text
     End Sub
     Private Sub live_text_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
         Timer1.Enabled = False
+        cons.Dispose()
     End Sub
     Private Sub live_text_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Timer1.Enabled = False
@@ -230,6 +231,7 @@ Public Class live_text
     End Sub
 
     Private Sub PictureBox1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseDown
+        sPosition = e.Location
     End Sub
 
     Private Sub PictureBox1_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBox1.MouseLeave

@@ -371,8 +371,11 @@ Public Class main
                 ' directory; a missing or unreadable file throws here and nothing catches it.
                 xmlFile = Xml.XmlReader.Create("Rodali Layouts/" & Kbly & ".kblt", New Xml.XmlReaderSettings())
 
-                ds.ReadXml(xmlFile)
-                xmlFile.Close()
+                Try
+                    ds.ReadXml(xmlFile)
+                Finally
+                    xmlFile.Close()
+                End Try
                 ' Set before the view is built, so sorting and lookups on Roman_char treat "a" and
                 ' "A" as different keys.
                 ds.CaseSensitive = True

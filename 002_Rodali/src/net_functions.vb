@@ -43,22 +43,26 @@ Public Class net_functions
             ' Get the request stream.
             stream = request.GetRequestStream()
             ' Write the data to the request stream.
-            stream.Write(byteArray, 0, byteArray.Length)
-            ' Close the Stream object.
-            stream.Close()
+            Using stream
+                stream.Write(byteArray, 0, byteArray.Length)
+                ' Close the Stream object.
+                stream.Close()
+            End Using
             ' Get the response.
             response = request.GetResponse()
-            ' Get the stream containing content returned by the server.
-            stream = response.GetResponseStream()
-            ' Open the stream using a StreamReader for easy access.
-            reader = New StreamReader(stream)
-            ' Read the content.
-            Dim responseFromServer As String = reader.ReadToEnd()
-            ' Clean up the streams.
-            reader.Close()
-            stream.Close()
-            response.Close()
-            Return responseFromServer
+            Using response
+                ' Get the stream containing content returned by the server.
+                stream = response.GetResponseStream()
+                ' Open the stream using a StreamReader for easy access.
+                reader = New StreamReader(stream)
+                ' Read the content.
+                Dim responseFromServer As String = reader.ReadToEnd()
+                ' Clean up the streams.
+                reader.Close()
+                stream.Close()
+                response.Close()
+                Return responseFromServer
+            End Using
         Catch ex As Exception
             ' Any failure, including an HTTP error status, returns the literal "ERROR". A server
             ' reply of "ERROR" cannot be told apart from a failure.

@@ -614,7 +614,7 @@ Public Class phonetic_word
                     ElseIf preCha = "D" Then
                         r_kar = 1
                         ax_ord = ax_ord.Substring(0, ax_ord.Length - 1)
-                        output_Char = "ড্ৰ"
+                        output_Char = "ঢ্ৰ"
                     ElseIf preCha = "t" Then
                         r_kar = 1
                         ax_ord = ax_ord.Substring(0, ax_ord.Length - 1)
@@ -1007,8 +1007,10 @@ Public Class phonetic_word
                     output_Char = "ক্ব"
                 End If
                 If previousChar = "g" Then
-                    ax_ord = ax_ord.Substring(0, ax_ord.Length - 1)
-                    output_Char = "গ্ব"
+                    If Not (preCha = "n" Or preCha = "N") Then
+                        ax_ord = ax_ord.Substring(0, ax_ord.Length - 1)
+                        output_Char = "গ্ব"
+                    End If
                 End If
 
                 If previousChar = "j" Then
@@ -1471,9 +1473,8 @@ Public Class phonetic_word
         If s.Contains("r") Then
             ' Every r becomes R, which DENA maps to ড় instead of ৰ.
             Dim removingr As String = s.Replace("r", "R")
-            ' The whole string goes to DENA as one key, and DENA's redo call still moves the
-            ' shared history that the next keystroke reads.
-            Return DENA(removingr)
+            ' Converted key by key, as a typed word is; eng2assam clears the history afterwards.
+            Return eng2assam(removingr)
         End If
         Return ""
     End Function
