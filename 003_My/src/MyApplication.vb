@@ -11,10 +11,10 @@ Namespace My
 
             ' CodeBase is a URI ("file:///C:/App/x.exe", "file:///app/x.exe" on Mono); its local path
             ' gives the folder of the executable on either.
-            Dim strathtro As String = IO.Path.GetDirectoryName(New Uri(System.Reflection.Assembly.GetExecutingAssembly.GetName.CodeBase).LocalPath)
+            Dim PathToApp As String = IO.Path.GetDirectoryName(New Uri(System.Reflection.Assembly.GetExecutingAssembly.GetName.CodeBase).LocalPath)
             ' The folders sit next to the executable and are created before the main form opens.
-            If IO.Directory.Exists(IO.Path.Combine(strathtro, "Layout Images")) = False Then IO.Directory.CreateDirectory(IO.Path.Combine(strathtro, "Layout Images"))
-            If IO.Directory.Exists(IO.Path.Combine(strathtro, "Rodali Layouts")) = False Then IO.Directory.CreateDirectory(IO.Path.Combine(strathtro, "Rodali Layouts"))
+            If IO.Directory.Exists(IO.Path.Combine(PathToApp, "Layout Images")) = False Then IO.Directory.CreateDirectory(IO.Path.Combine(PathToApp, "Layout Images"))
+            If IO.Directory.Exists(IO.Path.Combine(PathToApp, "Rodali Layouts")) = False Then IO.Directory.CreateDirectory(IO.Path.Combine(PathToApp, "Rodali Layouts"))
 
         End Sub
 
