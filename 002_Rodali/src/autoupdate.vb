@@ -21,11 +21,9 @@ Public Class autoupdate
 
                 If o = vbYes Then
                     Dim psi As New ProcessStartInfo()
-                    Dim proc As Process
-
                     psi.FileName = "Rodupdater"
                     psi.WindowStyle = ProcessWindowStyle.Normal
-                    proc = Process.Start(psi)
+                    Process.Start(psi)
                     End
                 End If
             End If

@@ -12,10 +12,9 @@ Public Class insc_word
     ''' </summary>
     Public Shared Function eng2assam(ByVal input As String) As String
         ax_ord = ""
-        Dim s As String = input
         Dim k As String = ""
 
-        For i As Integer = 0 To s.Length - 1
+        For i As Integer = 0 To input.Length - 1
 
             k = DENAINSC(input.Chars(i))
             ax_ord = ax_ord & k

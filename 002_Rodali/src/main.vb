@@ -17,9 +17,7 @@ Public Class main
     Public WithEvents shortcutkey As New ax.KeyboardLowLevelHook
 
     Private Sub shortcutkey_KeyDown(sender As Object, e As KeyEventArgs) Handles shortcutkey.KeyDown
-        ' e.Control is True while Ctrl is held; the ToString and CBool round trip gives back the
-        ' same Boolean.
-        If (CBool(e.Control.ToString())) Then
+        If e.Control Then
             ' Only Ctrl+Space is consumed and switches mode; every other key is left untouched.
             If (e.KeyCode = Keys.Space) Then
                 e.Handled = True

@@ -32,10 +32,9 @@ Public Class net_functions
 
             request = WebRequest.Create(url)
             request.Method = method
-            Dim postData As String = data
             ' ContentLength counts UTF-8 bytes, not characters. For example, "অ" is 1 character
             ' but 3 bytes.
-            Dim byteArray As Byte() = System.Text.Encoding.UTF8.GetBytes(postData)
+            Dim byteArray As Byte() = System.Text.Encoding.UTF8.GetBytes(data)
             ' Set the ContentType property of the WebRequest.
             request.ContentType = "application/x-www-form-urlencoded"
             ' Set the ContentLength property of the WebRequest.

@@ -1452,12 +1452,11 @@ Public Class phonetic_word
     ''' </summary>
     Public Shared Function eng2assam(ByVal input As String) As String
         ax_ord = ""
-        Dim c As String = input
         Dim cu As String = ""
-        ' An empty input skips the loop and returns "". Nothing as input throws on c.Length.
-        For i As Integer = 0 To c.Length - 1
+        ' An empty input skips the loop and returns "". Nothing as input throws on input.Length.
+        For i As Integer = 0 To input.Length - 1
             ' Each UTF-16 character of input is one key.
-            cu = DENA(CStr(input(i)))
+            cu = DENA(input(i))
             ax_ord = ax_ord & cu
         Next
         ' History is cleared after the loop, not before, so the next call starts clean only if
@@ -1471,10 +1470,9 @@ Public Class phonetic_word
     ''' </summary>
     Public Shared Function predict(ByVal s As String) As String
         If s.Contains("r") Then
-            ' Every r becomes R, which DENA maps to ড় instead of ৰ.
-            Dim removingr As String = s.Replace("r", "R")
-            ' Converted key by key, as a typed word is; eng2assam clears the history afterwards.
-            Return eng2assam(removingr)
+            ' Every r becomes R, which DENA maps to ড় instead of ৰ. The string is converted key by
+            ' key, as a typed word is; eng2assam clears the history afterwards.
+            Return eng2assam(s.Replace("r", "R"))
         End If
         Return ""
     End Function
