@@ -1,10 +1,10 @@
 Imports System.Runtime.InteropServices
 ''' <summary>
-''' Follows the window the user types into for the live window: its handle (indo), the caret's
-''' screen position in it, and the process that owns the foreground window.
+''' Follows the window the user types into for the live window: its handle (target_window), the
+''' caret's screen position in it, and the process that owns the foreground window.
 ''' </summary>
 Public Class form_controller
-    Public Shared indo As IntPtr
+    Public Shared target_window As IntPtr
     Dim caret As Point
 
     <StructLayout(LayoutKind.Sequential)> Structure RECT
@@ -31,11 +31,11 @@ Public Class form_controller
     ''' under the caret. Without caret information the last point stays.
     ''' </summary>
     Public Sub EvaluateCaretPosition()
-        indo = GetForegroundWindow()
+        target_window = GetForegroundWindow()
         Dim pid As Integer
         Dim info As New GUITHREADINFO
         info.cbSize = Marshal.SizeOf(info)
-        If GetGUIThreadInfo(GetWindowThreadProcessId(indo, pid), info) Then
+        If GetGUIThreadInfo(GetWindowThreadProcessId(target_window, pid), info) Then
             Dim p As New Point(info.rcCaret.Left, info.rcCaret.Bottom)
             ClientToScreen(info.hwndCaret, p)
             caret = p

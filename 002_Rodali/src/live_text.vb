@@ -10,7 +10,7 @@ Public Class live_text
     Dim cmd As New SQLiteCommand
     Dim cmd1 As New SQLiteCommand
     Dim sql As String
-    Dim dataset, dataset1 As SQLiteDataReader
+    Dim reader, reader1 As SQLiteDataReader
     Public si, si2, tblName, its_kaar As String
     Public rowcount As Integer
     Public predict_track As Boolean = False : Dim sPosition As New Point
@@ -156,16 +156,16 @@ Public Class live_text
         cmd.CommandText = sqlt(0) + tblName + sqlt(1)
         cmd.Parameters.AddWithValue("@query", enc_sdx)
         cmd.CommandType = CommandType.Text
-        dataset = cmd.ExecuteReader
-        If (dataset.HasRows) Then
-            While dataset.Read()
+        reader = cmd.ExecuteReader
+        If (reader.HasRows) Then
+            While reader.Read()
                 ' Each row is shown as "column0 column1". A double-click cuts at the last space,
                 ' so only column 0 is typed.
-                ListBox1.Items.Add(dataset.GetString(0) + " " + dataset.GetString(1))
+                ListBox1.Items.Add(reader.GetString(0) + " " + reader.GetString(1))
                 gen_pat = False
             End While
         End If
-        dataset.Close()
+        reader.Close()
         cmd.Dispose()
         ' Height is capped at 8 rows: max 5 gives 115 px, and max 12 gives 184 px, the designer
         ' height.
@@ -187,14 +187,14 @@ Public Class live_text
         cmd.CommandText = sqlt_ins(0) + tblName + sqlt(1)
         cmd.Parameters.AddWithValue("@query", enc_sdx)
         cmd.CommandType = CommandType.Text
-        dataset = cmd.ExecuteReader
-        If (dataset.HasRows) Then
-            While dataset.Read()
-                ListBox1.Items.Add(dataset.GetString(0) + " " + dataset.GetString(1))
+        reader = cmd.ExecuteReader
+        If (reader.HasRows) Then
+            While reader.Read()
+                ListBox1.Items.Add(reader.GetString(0) + " " + reader.GetString(1))
                 gen_pat = False
             End While
         End If
-        dataset.Close()
+        reader.Close()
         cmd.Dispose()
         If suggestion.max < 8 Then
             ListBox1.Height = suggestion.max * ListBox1.ItemHeight
@@ -216,12 +216,12 @@ Public Class live_text
         cmd.CommandText = sqlt_ins(1) + tblName + sqlt_ins(2)
         cmd.CommandType = CommandType.Text
         cmd.Parameters.AddWithValue("@er", si)
-        dataset = cmd.ExecuteReader
-        While dataset.Read()
-            ListBox1.Items.Add(dataset.GetString(0))
+        reader = cmd.ExecuteReader
+        While reader.Read()
+            ListBox1.Items.Add(reader.GetString(0))
             gen_pat = False
         End While
-        dataset.Close()
+        reader.Close()
         cmd.Dispose()
         If suggestion.max < 8 Then
             ListBox1.Height = suggestion.max * ListBox1.ItemHeight
@@ -319,8 +319,8 @@ Public Class live_text
 
     Public Sub make_me_inactive()
         ' Does nothing until a target window handle has been stored.
-        If Not form_controller.indo = IntPtr.Zero Then
-            SetForegroundWindow(form_controller.indo)
+        If Not form_controller.target_window = IntPtr.Zero Then
+            SetForegroundWindow(form_controller.target_window)
 
         End If
     End Sub
