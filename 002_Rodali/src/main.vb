@@ -363,11 +363,9 @@ Public Class main
                 ' without it ReadXml would add the new rows to the old ones.
                 ds.Clear()
 
-                Dim Kbly As String = My.Settings.customlayout
-
                 ' Relative path, so the layout file is looked up under the current working
                 ' directory; a missing or unreadable file throws here and nothing catches it.
-                xmlFile = Xml.XmlReader.Create("Rodali Layouts/" & Kbly & ".kblt", New Xml.XmlReaderSettings())
+                xmlFile = Xml.XmlReader.Create("Rodali Layouts/" & My.Settings.customlayout & ".kblt", New Xml.XmlReaderSettings())
 
                 Try
                     ds.ReadXml(xmlFile)
